@@ -45,7 +45,7 @@ Public Class UsersForm
     ''' </summary>
     Private Function GetUserDetails(ByVal Index As Integer) As UserInfo
         Dim Info As New UserInfo
-        Info.Password = PasswordText.Decrypt(Trim(CStr(dsUsers.Tables(0).Rows(Index)("Password"))))
+        Info.Password = Helper.DecryptData(Trim(CStr(dsUsers.Tables(0).Rows(Index)("Password"))))
         Info.PKUserId = CLng(dsUsers.Tables(0).Rows(Index)("PKUserID"))
         Info.Role = CStr(dsUsers.Tables(0).Rows(Index)("Role"))
         Info.UserName = CStr(dsUsers.Tables(0).Rows(Index)("UserName"))
