@@ -1,5 +1,9 @@
 Imports System.IO
 Imports Mono.Data.Sqlite
+
+' The tests share one database file and the WinForms thread, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Lays a new local database from the shipped schema before each test that needs one.
 ''' </summary>
