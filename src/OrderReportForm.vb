@@ -26,7 +26,7 @@ Public Class OrderReportForm
         dgSelling.DataSource = dsProduct
         'Total selling price
         dgSelling.Enabled = True
-        If Not (dgSelling.DataSource Is Nothing) Then
+        If Not (dgSelling.DataSource Is Nothing) AndAlso Not (dgSelling.BindingContext Is Nothing) Then
             ' The row count comes from the "Table" member the grid is bound to, and an empty
             ' result leaves the total at 0.00.
             For i = 0 To dgSelling.BindingContext(dgSelling.DataSource, dgSelling.DataMember).Count - 1 Step 1

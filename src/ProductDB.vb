@@ -30,7 +30,7 @@ Public Class ProductDB
         pBalanceLeft.Value = DBNull.Value
 
 
-        AccessHelper.ExecuteNonQuery(ConnectionString, CommandType.Text, "Insert into Product (PKProductID,ProductDescription,ProductType,RecommendedPrice,SellingPrice) values (?,?,?,?,?)", pPKProductID, pProductType, pProductDescription, pRecommendedPrice, pBalanceLeft)
+        AccessHelper.ExecuteNonQuery(ConnectionString, CommandType.Text, "Insert into Product (PKProductID,ProductDescription,ProductType,RecommendedPrice,SellingPrice) values (?,?,?,?,?)", pPKProductID, pProductDescription, pProductType, pRecommendedPrice, pBalanceLeft)
 
     End Function
 

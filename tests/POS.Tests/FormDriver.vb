@@ -2,7 +2,8 @@ Imports System.Reflection
 ''' <summary>
 ''' Works the modal windows that a handler under test opens: while its modal loop runs, each new
 ''' dialog is handed to the next of the given actions, and each message box is closed with its
-''' text kept in Messages.
+''' text kept in Messages. Under Mono the first modal window after a Show() closes at once unless
+''' Application.DoEvents() runs between them.
 ''' </summary>
 Public Class FormDriver
     Implements IDisposable
@@ -12,6 +13,8 @@ Public Class FormDriver
     Private ReadOnly mSeen As New List(Of Form)
     ''' <summary>The text of each message box seen, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
+    ''' <summary>The caption of each message box seen, in order.</summary>
+    Public ReadOnly Captions As New List(Of String)
 
     Public Sub New(ByVal ParamArray actions As Action(Of Form)())
         For Each a As Action(Of Form) In actions
@@ -31,6 +34,7 @@ Public Class FormDriver
                 Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 If text IsNot Nothing Then
                     Messages.Add(CStr(text.GetValue(f)))
+                    Captions.Add(f.Text)
                     f.Close()
                 ElseIf mActions.Count > 0 Then
                     mActions.Dequeue()(f)

@@ -1,0 +1,51 @@
+Imports System.IO
+Public Class UpdateProductTypesTests
+
+    Public Sub New()
+        TestDatabase.Reset()
+    End Sub
+
+    Private Sub ClickUpdate()
+        Using dialog As New UpdateProductTypeDialog
+            dialog.Show()
+            Application.DoEvents()
+            dialog.btnUpdate.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UpdateTakesTheCentralListThenItsChanges()
+        Using New CentralService()
+            ClickUpdate()
+        End Using
+        Assert.Equal(4, ProductDB.GetAllProducts().Tables(0).Rows.Count)
+        Assert.Equal(10D, ProductDB.GetProductDetails(1).RecommendedPrice)
+
+        ' The service drops product 4 and changes product 1's price and description.
+        Dim changed As String = Path.GetTempFileName()
+        Dim data As New DataSet
+        data.ReadXml(CentralService.SeedData)
+        data.Tables("Product").Rows(3).Delete()
+        data.Tables("Product").Rows(0)("RecommendedPrice") = "12.00"
+        data.Tables("Product").Rows(0)("ProductDescription") = "Changed"
+        data.WriteXml(changed)
+        Using New CentralService(changed)
+            ClickUpdate()
+        End Using
+        Dim products As DataTable = ProductDB.GetAllProducts().Tables(0)
+        Assert.Equal(3, products.Rows.Count)
+        Assert.Empty(products.Select("PKProductID=4"))
+        Assert.Equal(12D, ProductDB.GetProductDetails(1).RecommendedPrice)
+        Assert.Equal("Changed", ProductDB.GetProductDetails(1).ProductDescription)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateWithTheServiceDownSaysSo()
+        Using driver As New FormDriver()
+            ClickUpdate()
+            Assert.Equal(New String() {"Could not Connect to Server"}, driver.Captions.ToArray())
+        End Using
+        Assert.Empty(ProductDB.GetAllProducts().Tables(0).Rows)
+    End Sub
+
+End Class
