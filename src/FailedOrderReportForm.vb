@@ -23,7 +23,7 @@ Partial Public Class FailedOrderReportForm
         ' the returned data set must contain that table name.
         ds = FailedOrderReportDB.GetFailedOrderReport(CInt(Helper.BranchID))
 
-        dgFailedOrders.DataSource = ds
+        dgFailedOrders.SetDataBinding(ds, "FailedOrders")
     End Sub
 
     Private Sub btnReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReport.Click

@@ -23,7 +23,7 @@ Public Class OrderReportForm
 
         dsProduct = OrderDB.GetAllOrdersWithProductDetails(status, dtpFromDate.Value, dtpToDate.Value)
         dgSelling.Enabled = False
-        dgSelling.DataSource = dsProduct
+        dgSelling.SetDataBinding(dsProduct, "Table")
         'Total selling price
         dgSelling.Enabled = True
         If Not (dgSelling.DataSource Is Nothing) AndAlso Not (dgSelling.BindingContext Is Nothing) Then

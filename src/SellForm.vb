@@ -58,7 +58,7 @@ Public Class SellForm
     Private Sub BindGrid()
         dsProduct = OrderDB.GetAllOrdersWithProductDetails(status, dtpFromDate.Value, dtpToDate.Value)
         dgSelling.Enabled = False
-        dgSelling.DataSource = dsProduct
+        dgSelling.SetDataBinding(dsProduct, "Table")
         dgSelling.Enabled = True
         Dim totalSellingPrice As Decimal
         Dim rowCount As Integer = 0

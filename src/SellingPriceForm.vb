@@ -43,7 +43,7 @@ Public Class SellingPriceForm
         dsSellingPrice = ProductDB.GetAllProducts()
         ' The grid and its table style map to a table named "Table", so the column headers and
         ' price formats only apply under that name.
-        dgSellingPrice.DataSource = dsSellingPrice
+        dgSellingPrice.SetDataBinding(dsSellingPrice, "Table")
     End Sub
 
     ''' <summary>

@@ -22,7 +22,7 @@ Public Class UsersForm
     ''' </summary>
     Private Sub BindGrid()
         dsUsers = UserDB.GetAllUsers
-        dgUsers.DataSource = dsUsers
+        dgUsers.SetDataBinding(dsUsers, "Table")
     End Sub
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Dim frm As New UsersDialog(Nothing)
