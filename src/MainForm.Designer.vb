@@ -23,6 +23,8 @@ Partial Public Class MainForm
     Friend WithEvents btnUpdateProductTypes As System.Windows.Forms.Button
     Friend WithEvents btnOrderReport As System.Windows.Forms.Button
     Friend WithEvents btnFailedOrderReport As System.Windows.Forms.Button
+    Friend WithEvents btnUsers As System.Windows.Forms.Button
+    Friend WithEvents btnChangePassword As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
@@ -36,6 +38,8 @@ Partial Public Class MainForm
         Me.btnUpdateProductTypes = New System.Windows.Forms.Button
         Me.btnOrderReport = New System.Windows.Forms.Button
         Me.btnFailedOrderReport = New System.Windows.Forms.Button
+        Me.btnUsers = New System.Windows.Forms.Button
+        Me.btnChangePassword = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
@@ -113,17 +117,38 @@ Partial Public Class MainForm
         Me.btnFailedOrderReport.BackColor = System.Drawing.Color.DimGray
         Me.btnFailedOrderReport.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnFailedOrderReport.ForeColor = System.Drawing.Color.Gainsboro
-        Me.btnFailedOrderReport.Location = New System.Drawing.Point(320, 304)
+        Me.btnFailedOrderReport.Location = New System.Drawing.Point(168, 368)
         Me.btnFailedOrderReport.Name = "btnFailedOrderReport"
-        Me.btnFailedOrderReport.Size = New System.Drawing.Size(72, 16)
+        Me.btnFailedOrderReport.Size = New System.Drawing.Size(168, 56)
         Me.btnFailedOrderReport.TabIndex = 5
         Me.btnFailedOrderReport.Text = "Failed Order Report"
-        Me.btnFailedOrderReport.Visible = False
+        '
+        'btnUsers
+        '
+        Me.btnUsers.BackColor = System.Drawing.SystemColors.ActiveCaption
+        Me.btnUsers.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnUsers.ForeColor = System.Drawing.Color.Lavender
+        Me.btnUsers.Location = New System.Drawing.Point(32, 440)
+        Me.btnUsers.Name = "btnUsers"
+        Me.btnUsers.Size = New System.Drawing.Size(168, 56)
+        Me.btnUsers.TabIndex = 6
+        Me.btnUsers.Text = "Users"
+        '
+        'btnChangePassword
+        '
+        Me.btnChangePassword.BackColor = System.Drawing.SystemColors.ActiveCaption
+        Me.btnChangePassword.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnChangePassword.ForeColor = System.Drawing.Color.Lavender
+        Me.btnChangePassword.Location = New System.Drawing.Point(288, 440)
+        Me.btnChangePassword.Name = "btnChangePassword"
+        Me.btnChangePassword.Size = New System.Drawing.Size(176, 56)
+        Me.btnChangePassword.TabIndex = 11
+        Me.btnChangePassword.Text = "Change Password"
         '
         'Label1
         '
         Me.Label1.BackColor = System.Drawing.Color.DarkSlateBlue
-        Me.Label1.Location = New System.Drawing.Point(0, 360)
+        Me.Label1.Location = New System.Drawing.Point(0, 504)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(504, 16)
         Me.Label1.TabIndex = 7
@@ -149,7 +174,7 @@ Partial Public Class MainForm
         'AxWebBrowser1
         '
         Me.AxWebBrowser1.Enabled = True
-        Me.AxWebBrowser1.Location = New System.Drawing.Point(0, 376)
+        Me.AxWebBrowser1.Location = New System.Drawing.Point(0, 520)
         Me.AxWebBrowser1.OcxState = CType(resources.GetObject("AxWebBrowser1.OcxState"), System.Windows.Forms.AxHost.State)
         Me.AxWebBrowser1.Size = New System.Drawing.Size(504, 150)
         Me.AxWebBrowser1.TabIndex = 10
@@ -158,11 +183,13 @@ Partial Public Class MainForm
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.Color.LightGray
-        Me.ClientSize = New System.Drawing.Size(506, 471)
+        Me.ClientSize = New System.Drawing.Size(506, 615)
         Me.Controls.Add(Me.AxWebBrowser1)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.btnChangePassword)
+        Me.Controls.Add(Me.btnUsers)
         Me.Controls.Add(Me.btnFailedOrderReport)
         Me.Controls.Add(Me.btnOrderReport)
         Me.Controls.Add(Me.btnUpdateProductTypes)

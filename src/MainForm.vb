@@ -64,6 +64,16 @@ Partial Public Class MainForm
         frmFailedOrders.ShowDialog()
     End Sub
 
+    Private Sub btnUsers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUsers.Click
+        frmUsers = New UsersForm
+        frmUsers.ShowDialog()
+    End Sub
+
+    Private Sub btnChangePassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangePassword.Click
+        frmChangePassword = New ChangePassword
+        frmChangePassword.ShowDialog()
+    End Sub
+
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
