@@ -12,6 +12,7 @@ Public Class ChangePasswordTests
     Public Sub OKStoresTheNewPassword()
         Dim frm As New ChangePassword
         frm.Show()
+        Application.DoEvents()
         frm.txtCurrentPassword.Text = "admin"
         frm.txtNewPassword.Text = "n3w"
         frm.txtConfirmPassword.Text = "n3w"
@@ -36,6 +37,7 @@ Public Class ChangePasswordTests
                                        New String() {"admin", "", ""}}
             Dim frm As New ChangePassword
             frm.Show()
+            Application.DoEvents()
             frm.txtCurrentPassword.Text = entry(0)
             frm.txtNewPassword.Text = entry(1)
             frm.txtConfirmPassword.Text = entry(2)

@@ -1,11 +1,11 @@
 Public Class MainFormTests
 
-    ' MainForm's designer reads its images from src/MainForm.resx; drop the Skip when it is in.
-    <Fact(Skip:="needs src/MainForm.resx")>
+    <Fact>
     Public Sub StaffMenuAndChangePasswordButton()
         Helper.UserDetails = New UserInfo With {.UserName = "clerk", .Role = "Staff"}
         Dim frm As New MainForm
         frm.Show()
+        Application.DoEvents()
 
         Assert.False(frm.btnUpdateProductTypes.Enabled)
         Assert.False(frm.btnSetSellingPrices.Enabled)

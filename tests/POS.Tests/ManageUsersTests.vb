@@ -13,16 +13,9 @@ Public Class ManageUsersTests
         Return -1
     End Function
 
-    ''' <summary>
-    ''' Shows a new UsersForm with the named user's row current. A new form for each step: Mono's
-    ''' DataGrid drops its DataMember when UsersForm.BindGrid binds a second data set, so after
-    ''' the first reload the grid no longer lists the users.
-    ''' </summary>
-    Private Shared Function ShowUsersForm(ByVal userName As String) As UsersForm
-        Dim frm As New UsersForm
-        frm.Show()
-        If userName IsNot Nothing Then frm.dgUsers.CurrentRowIndex = RowOf(userName)
-        Return frm
+    ''' <summary>The number of users the form's grid lists.</summary>
+    Private Shared Function GridCount(ByVal frm As UsersForm) As Integer
+        Return frm.dgUsers.BindingContext(frm.dgUsers.DataSource, frm.dgUsers.DataMember).Count
     End Function
 
     ''' <summary>
@@ -48,7 +41,9 @@ Public Class ManageUsersTests
 
     <Fact>
     Public Sub UsersFormAddsEditsAndDeletesAUser()
-        Dim frm As UsersForm = ShowUsersForm(Nothing)
+        Dim frm As New UsersForm
+        frm.Show()
+        Application.DoEvents()
         Using driver As New FormDriver(Sub(dlg)
                                            Dim d = CType(dlg, UsersDialog)
                                            d.txtUserName.Text = "clerk"
@@ -58,14 +53,14 @@ Public Class ManageUsersTests
                                        End Sub)
             frm.btnAdd.PerformClick()
         End Using
-        frm.Close()
+        Assert.Equal(2, GridCount(frm))
         Dim id As Integer = UserDB.Authenticate("clerk", "s3cret")
         Assert.True(id > 0)
         Assert.Equal(Helper.EncryptData("s3cret"), UserDB.GetUserDetails(id).Password)
         Assert.Equal("Staff", UserDB.GetUserDetails(id).Role)
 
         ' The dialog gets the password decrypted, so saving it unchanged keeps the login working.
-        frm = ShowUsersForm("clerk")
+        frm.dgUsers.CurrentRowIndex = RowOf("clerk")
         Using driver As New FormDriver(Sub(dlg)
                                            Dim d = CType(dlg, UsersDialog)
                                            d.cboRole.SelectedItem = "Admin"
@@ -73,12 +68,12 @@ Public Class ManageUsersTests
                                        End Sub)
             frm.btnEdit.PerformClick()
         End Using
-        frm.Close()
         Assert.Equal("Admin", UserDB.GetUserDetails(id).Role)
         Assert.Equal(id, UserDB.Authenticate("clerk", "s3cret"))
 
-        frm = ShowUsersForm("clerk")
+        frm.dgUsers.CurrentRowIndex = RowOf("clerk")
         ClickAnsweringYes(frm.btnDelete)
+        Assert.Equal(1, GridCount(frm))
         frm.Close()
         Assert.Equal(-1, RowOf("clerk"))
         Assert.NotEqual(-1, RowOf("admin"))
@@ -89,6 +84,7 @@ Public Class ManageUsersTests
         For Each entry As String() In {New String() {"", "s3cret"}, New String() {"clerk", ""}}
             Dim dlg As New UsersDialog(Nothing)
             dlg.Show()
+            Application.DoEvents()
             dlg.txtUserName.Text = entry(0)
             dlg.txtPassword.Text = entry(1)
             Using driver As New FormDriver()
