@@ -7,7 +7,8 @@ Public Class UserInfo
     Public Password As String
     Public Role As String
     ''' <summary>
-    ''' UserDB never reads or writes these three flags, so they stay False.
+    ''' UserDB never reads or writes these three flags; the login sets them from Role: all True
+    ''' for Admin, all False for Staff.
     ''' </summary>
     Public AccessUpdate As Boolean
     Public AccessSetPrice As Boolean
