@@ -37,7 +37,8 @@ Public Class FormDriver
                     Captions.Add(f.Text)
                     f.Close()
                 ElseIf mActions.Count > 0 Then
-                    mActions.Dequeue()(f)
+                    ' Run outside this tick, so that ticks go on in the action's own modal windows.
+                    f.BeginInvoke(mActions.Dequeue(), f)
                 End If
                 Exit For
             End If

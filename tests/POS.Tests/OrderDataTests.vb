@@ -49,13 +49,18 @@ Public Class OrderDataTests
     End Sub
 
     <Fact>
-    Public Sub OrderReportFormTotalsItsGrid()
+    Public Sub OrderReportFormTotalsItsGridAndPrintsIt()
         Using form As New OrderReportForm
             form.Show()
             Application.DoEvents()
             Assert.Equal("22.50", form.txtSellingPriceTotal.Text)
             form.rbnSold.Checked = True
             Assert.Equal("10.50", form.txtSellingPriceTotal.Text)
+            form.btnReport.PerformClick()
+            Using report As OrderReportDialog = Application.OpenForms.OfType(Of OrderReportDialog)().Single()
+                Assert.Equal(1, report.crvOrderReport.Rows.Count)
+                Assert.Equal("admin", report.crvOrderReport.Rows(0).Cells("UserName").Value)
+            End Using
         End Using
     End Sub
 
