@@ -25,7 +25,7 @@ Public Class UpdateProductTypeDialog
         daProduct.MissingSchemaAction = MissingSchemaAction.AddWithKey
         daProduct.Fill(dsLocalProduct, "Product")
         dsLocalProduct.Tables(0).DefaultView.RowFilter = "Active=True"
-        dgProducts.DataSource = dsLocalProduct.Tables(0).DefaultView()
+        dgProducts.SetDataBinding(dsLocalProduct.Tables(0).DefaultView(), "")
 
     End Sub
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
@@ -80,7 +80,7 @@ Public Class UpdateProductTypeDialog
             daProduct.Update(dsLocalProduct)
             ' The view is rebound so rows deactivated above drop out of the grid.
             dsLocalProduct.Tables(0).DefaultView.RowFilter = "Active=True"
-            dgProducts.DataSource = dsLocalProduct.Tables(0).DefaultView()
+            dgProducts.SetDataBinding(dsLocalProduct.Tables(0).DefaultView(), "")
         Catch err As System.Net.WebException
             MsgBox(err.Message, , "Could not Connect to Server")
         Catch err As Exception

@@ -5,18 +5,20 @@ Public Class UpdateProductTypesTests
         TestDatabase.Reset()
     End Sub
 
-    Private Sub ClickUpdate()
+    ''' <summary>Clicks Update on a new dialog and returns the number of products its grid lists.</summary>
+    Private Function ClickUpdate() As Integer
         Using dialog As New UpdateProductTypeDialog
             dialog.Show()
             Application.DoEvents()
             dialog.btnUpdate.PerformClick()
+            Return dialog.dgProducts.BindingContext(dialog.dgProducts.DataSource, dialog.dgProducts.DataMember).Count
         End Using
-    End Sub
+    End Function
 
     <Fact>
     Public Sub UpdateTakesTheCentralListThenItsChanges()
         Using New CentralService()
-            ClickUpdate()
+            Assert.Equal(4, ClickUpdate())
         End Using
         Assert.Equal(4, ProductDB.GetAllProducts().Tables(0).Rows.Count)
         Assert.Equal(10D, ProductDB.GetProductDetails(1).RecommendedPrice)
@@ -30,7 +32,7 @@ Public Class UpdateProductTypesTests
         data.Tables("Product").Rows(0)("ProductDescription") = "Changed"
         data.WriteXml(changed)
         Using New CentralService(changed)
-            ClickUpdate()
+            Assert.Equal(3, ClickUpdate())
         End Using
         Dim products As DataTable = ProductDB.GetAllProducts().Tables(0)
         Assert.Equal(3, products.Rows.Count)
