@@ -95,7 +95,8 @@ Public Class OrderForm
             lsvItem = New ListViewItem
             lsvItem.Text = dt.Rows(iIndex)("ProductType")
             lsvItem.SubItems.Add(dt.Rows(iIndex)("ProductDescription"))
-            lsvItem.SubItems.Add(Format(dt.Rows(iIndex)("SellingPrice"), "RM #,##0.00"))
+            ' A product with no selling price yet shows an empty price (Mono's Format refuses DBNull).
+            lsvItem.SubItems.Add(Format(IIf(IsDBNull(dt.Rows(iIndex)("SellingPrice")), Nothing, dt.Rows(iIndex)("SellingPrice")), "RM #,##0.00"))
             lsvItem.SubItems.Add(dt.Rows(iIndex)("PKProductId"))
             lsvItem.ImageIndex = 0
 

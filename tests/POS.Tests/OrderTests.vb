@@ -4,13 +4,11 @@ Public Class OrderTests
         TestDatabase.Reset()
         Helper.UserDetails = UserDB.GetUserDetails(UserDB.Authenticate("admin", "admin"))
         Helper.BranchID = 0
-        ' Two of the central service's products, with selling prices set.
-        For Each product As ProductInfo In {New ProductInfo With {.PKProductID = 1, .ProductType = "e-Point 10", .RecommendedPrice = 10, .SellingPrice = 10.5D},
-                                            New ProductInfo With {.PKProductID = 4, .ProductType = "e-Point 100", .RecommendedPrice = 100, .SellingPrice = 101D}}
-            product.ProductDescription = " "
-            ProductDB.InsertProduct(product)
-            ProductDB.ModifyProduct(product)
-        Next
+        ' Two of the central service's products, the first with a selling price set.
+        Dim product As New ProductInfo With {.PKProductID = 1, .ProductType = "e-Point 10", .ProductDescription = " ", .RecommendedPrice = 10, .SellingPrice = 10.5D}
+        ProductDB.InsertProduct(product)
+        ProductDB.ModifyProduct(product)
+        ProductDB.InsertProduct(New ProductInfo With {.PKProductID = 4, .ProductType = "e-Point 100", .ProductDescription = " ", .RecommendedPrice = 100})
     End Sub
 
     Private Shared Function PlaceOrder(ByVal branchID As String, ByVal password As String) As Action(Of Form)
@@ -28,6 +26,7 @@ Public Class OrderTests
         Using service As New CentralService(), frm As New OrderForm
             frm.Show()
             Application.DoEvents()
+            Assert.Equal(2, frm.lvwProductType.Items.Count)
             Using driver As New FormDriver(PlaceOrder("1", "branch1"))
                 frm.btnPlaceOrder.PerformClick()
             End Using
