@@ -123,7 +123,7 @@ Partial Class ChangePassword
         Me.MinimizeBox = False
         Me.Name = "ChangePassword"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Change Password"
         Me.ResumeLayout(False)
         Me.PerformLayout()

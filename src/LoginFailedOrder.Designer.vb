@@ -99,7 +99,7 @@ Partial Class LoginFailedOrder
         Me.MinimizeBox = False
         Me.Name = "LoginFailedOrder"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Branch Login"
         Me.ResumeLayout(False)
         Me.PerformLayout()

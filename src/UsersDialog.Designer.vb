@@ -123,7 +123,7 @@ Partial Class UsersDialog
         Me.MinimizeBox = False
         Me.Name = "UsersDialog"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "User"
         Me.ResumeLayout(False)
         Me.PerformLayout()
