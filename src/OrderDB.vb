@@ -143,10 +143,8 @@ Public Class OrderDB
     Public Shared Function GetAllOrdersWithProducts(ByVal status, ByVal beginDate, ByVal endDate) As DataSet
         Dim pFromDate As New OleDbParameter("@pFromDate", OleDbType.Date)
         Dim pToDate As New OleDbParameter("@pFromDate", OleDbType.Date)
-        ' Both bounds are cut to midnight. An end of day 3 at 09:00 becomes day 3 at 00:00, so
-        ' orders placed later on day 3 fall outside BETWEEN.
-        pFromDate.Value = beginDate.Date
-        pToDate.Value = endDate.Date
+        pFromDate.Value = beginDate
+        pToDate.Value = endDate
 
         If status = 0 Then
             Return AccessHelper.ExecuteDataset(ConnectionString, CommandType.Text, _

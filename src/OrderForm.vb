@@ -18,11 +18,12 @@ Public Class OrderForm
 #End Region
 
     Private Sub btnPlaceOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlaceOrder.Click
+        ' With no product selected there is nothing to order.
+        If lvwProductType.SelectedItems.Count = 0 Then Exit Sub
         ' Disabled while the dialog is open so a second order cannot be placed. It is enabled
         ' again only if the order fails.
         btnPlaceOrder.Enabled = False
-        ' Column 3 is the zero-width PKProductID column. This needs a selected item, because
-        ' SelectedItems(0) throws when nothing is selected.
+        ' Column 3 is the zero-width PKProductID column.
         Dim pPODialog As New PlaceOrderDialog(CType(lvwProductType.SelectedItems(0).SubItems(3).Text, Long), lvwProductType.SelectedItems(0).Text)
         pPODialog.ShowDialog()
         If pPODialog.IsOrderSuccessful = True Then

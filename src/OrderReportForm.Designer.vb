@@ -142,7 +142,7 @@ Partial Class OrderReportForm
         'dgtbcOrderDateTime
         '
         Me.dgtbcOrderDateTime.Alignment = System.Windows.Forms.HorizontalAlignment.Right
-        Me.dgtbcOrderDateTime.Format = "MM/dd/yy hh:mm:ss"
+        Me.dgtbcOrderDateTime.Format = "MM/dd/yy HH:mm:ss"
         Me.dgtbcOrderDateTime.FormatInfo = Nothing
         Me.dgtbcOrderDateTime.HeaderText = "Order Date"
         Me.dgtbcOrderDateTime.MappingName = "OrderDateTime"
@@ -160,7 +160,7 @@ Partial Class OrderReportForm
         'dgtbcSellDateTime
         '
         Me.dgtbcSellDateTime.Alignment = System.Windows.Forms.HorizontalAlignment.Right
-        Me.dgtbcSellDateTime.Format = "MM/dd/yy hh:mm:ss"
+        Me.dgtbcSellDateTime.Format = "MM/dd/yy HH:mm:ss"
         Me.dgtbcSellDateTime.FormatInfo = Nothing
         Me.dgtbcSellDateTime.HeaderText = "Sold Date"
         Me.dgtbcSellDateTime.MappingName = "SellDateTime"
@@ -169,7 +169,7 @@ Partial Class OrderReportForm
         'dtpToDate
         '
         Me.dtpToDate.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.dtpToDate.CustomFormat = "MM/dd/yy hh:mm:ss"
+        Me.dtpToDate.CustomFormat = "MM/dd/yy HH:mm:ss"
         Me.dtpToDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpToDate.Location = New System.Drawing.Point(602, 40)
         Me.dtpToDate.Name = "dtpToDate"
@@ -228,7 +228,7 @@ Partial Class OrderReportForm
         'dtpFromDate
         '
         Me.dtpFromDate.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.dtpFromDate.CustomFormat = "MM/dd/yy hh:mm:ss"
+        Me.dtpFromDate.CustomFormat = "MM/dd/yy HH:mm:ss"
         Me.dtpFromDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpFromDate.Location = New System.Drawing.Point(234, 40)
         Me.dtpFromDate.Name = "dtpFromDate"

@@ -103,7 +103,7 @@ Partial Class SellForm
         'dtpToDate
         '
         Me.dtpToDate.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.dtpToDate.CustomFormat = "MM/dd/yyyy hh:mm:ss"
+        Me.dtpToDate.CustomFormat = "MM/dd/yyyy HH:mm:ss"
         Me.dtpToDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpToDate.Location = New System.Drawing.Point(484, 42)
         Me.dtpToDate.Name = "dtpToDate"
@@ -122,7 +122,7 @@ Partial Class SellForm
         'dtpFromDate
         '
         Me.dtpFromDate.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.dtpFromDate.CustomFormat = "MM/dd/yyyy hh:mm:ss"
+        Me.dtpFromDate.CustomFormat = "MM/dd/yyyy HH:mm:ss"
         Me.dtpFromDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpFromDate.Location = New System.Drawing.Point(212, 42)
         Me.dtpFromDate.Name = "dtpFromDate"
@@ -194,7 +194,7 @@ Partial Class SellForm
         'dgtbcOrderDateTime
         '
         Me.dgtbcOrderDateTime.Alignment = System.Windows.Forms.HorizontalAlignment.Right
-        Me.dgtbcOrderDateTime.Format = "MM/dd/yy hh:mm:ss"
+        Me.dgtbcOrderDateTime.Format = "MM/dd/yy HH:mm:ss"
         Me.dgtbcOrderDateTime.FormatInfo = Nothing
         Me.dgtbcOrderDateTime.HeaderText = "Order Date"
         Me.dgtbcOrderDateTime.MappingName = "OrderDateTime"

@@ -19,11 +19,14 @@ Public Class SellForm
     Private Sub btnSellSelectedTopUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSellSelectedTopUp.Click, dgSelling.DoubleClick
         ' -1 means no row is selected.
         If dgSelling.CurrentRowIndex = -1 Then Exit Sub
-        If GetOrderDetails(dgSelling.CurrentRowIndex).Status = "Sold" Then
+        ' A sorted grid lists the rows in another order than the table, so the current row is
+        ' looked up in the table.
+        Dim index As Integer = dsProduct.Tables(0).Rows.IndexOf(CType(dgSelling.BindingContext(dsProduct, "Table").Current, DataRowView).Row)
+        If GetOrderDetails(index).Status = "Sold" Then
             MsgBox("This is already sold")
             Exit Sub
         End If
-        Dim myOrder As OrderInfo = GetOrderDetails(dgSelling.CurrentRowIndex)
+        Dim myOrder As OrderInfo = GetOrderDetails(index)
         Dim objSellSelected As New SellSelectedTopDialog(myOrder)
         objSellSelected.ShowDialog()
         ' Rebind so a sale made in the dialog shows in the grid and the total.

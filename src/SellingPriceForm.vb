@@ -21,8 +21,11 @@ Public Class SellingPriceForm
             Return
         End If
 
-        Dim SellingPriceDialog As New SellingPriceDialog(GetProduct(dgSellingPrice.CurrentRowIndex))
+        ' A sorted grid lists the rows in another order than the table, so the current row is
+        ' looked up in the table.
+        Dim SellingPriceDialog As New SellingPriceDialog(GetProduct(dsSellingPrice.Tables(0).Rows.IndexOf(CType(dgSellingPrice.BindingContext(dsSellingPrice, "Table").Current, DataRowView).Row)))
         SellingPriceDialog.ShowDialog()
+        SellingPriceDialog.Dispose()
         ' Reloading after the dialog closes, whether or not a price was saved, shows the new
         ' prices and keeps dsSellingPrice matching the rows on screen.
         BindGrid()

@@ -85,6 +85,8 @@ Public Class UpdateProductTypeDialog
             MsgBox(err.Message, , "Could not Connect to Server")
         Catch err As Exception
             ErrorLog.LogError(err)
+            ' Changes that were not saved are dropped, so the grid does not show them.
+            dsLocalProduct.RejectChanges()
         End Try
 
     End Sub

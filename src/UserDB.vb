@@ -101,16 +101,20 @@ Public Class UserDB
         pUserName.Value = userName
         Dim dr As OleDbDataReader = AccessHelper.ExecuteReader(ConnectionString, CommandType.Text, "select * from BranchUser where [UserName]=?", pUserName)
 
-        If dr.Read Then
-            'If the password is matched then return the userid;otherwise return minus one
-            If dr("Password") = Helper.EncryptData(pword) Then
-                Return dr("PKUserID")
+        Try
+            If dr.Read Then
+                'If the password is matched then return the userid;otherwise return minus one
+                If dr("Password") = Helper.EncryptData(pword) Then
+                    Return dr("PKUserID")
+                Else
+                    Return -1
+                End If
             Else
-                Return -1
+                Return -2
             End If
-        Else
-            Return -2
-        End If
+        Finally
+            dr.Close()
+        End Try
 
     End Function
     ''' <summary>
@@ -122,13 +126,17 @@ Public Class UserDB
         pUserName.Value = userName
         Dim dr As OleDbDataReader = AccessHelper.ExecuteReader(ConnectionString, CommandType.Text, "select * from BranchUser where [UserName]=?", pUserName)
 
-        If dr.Read Then
+        Try
+            If dr.Read Then
 
-            Return dr("PKUserID")
+                Return dr("PKUserID")
 
-        Else
-            Return -2
-        End If
+            Else
+                Return -2
+            End If
+        Finally
+            dr.Close()
+        End Try
 
     End Function
 

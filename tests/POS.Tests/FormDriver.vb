@@ -45,6 +45,11 @@ Public Class FormDriver
         Next
     End Sub
 
+    ''' <summary>Sorts the rows a grid lists, as a click on a column header does.</summary>
+    Public Shared Sub SortGrid(ByVal grid As DataGrid, ByVal sort As String)
+        CType(CType(grid.BindingContext(grid.DataSource, grid.DataMember), CurrencyManager).List, DataView).Sort = sort
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         mTimer.Dispose()
     End Sub

@@ -60,7 +60,9 @@ Public Class ManageUsersTests
         Assert.Equal("Staff", UserDB.GetUserDetails(id).Role)
 
         ' The dialog gets the password decrypted, so saving it unchanged keeps the login working.
-        frm.dgUsers.CurrentRowIndex = RowOf("clerk")
+        ' Sorted by name, the grid lists clerk first.
+        FormDriver.SortGrid(frm.dgUsers, "UserName DESC")
+        frm.dgUsers.CurrentRowIndex = 0
         Using driver As New FormDriver(Sub(dlg)
                                            Dim d = CType(dlg, UsersDialog)
                                            d.cboRole.SelectedItem = "Admin"
@@ -71,7 +73,9 @@ Public Class ManageUsersTests
         Assert.Equal("Admin", UserDB.GetUserDetails(id).Role)
         Assert.Equal(id, UserDB.Authenticate("clerk", "s3cret"))
 
-        frm.dgUsers.CurrentRowIndex = RowOf("clerk")
+        ' Sorted by name, the grid lists clerk first.
+        FormDriver.SortGrid(frm.dgUsers, "UserName DESC")
+        frm.dgUsers.CurrentRowIndex = 0
         ClickAnsweringYes(frm.btnDelete)
         Assert.Equal(1, GridCount(frm))
         frm.Close()

@@ -46,6 +46,8 @@ Public Class OrderDataTests
         Assert.Equal("OrderFormData", report.Tables(0).TableName)
         Assert.Equal({2L, 3L}, Ids(report, "OrderID"))
         Assert.All(report.Tables(0).Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal("admin", r("UserName")))
+        ' The bounds keep their time of day, as in the grid.
+        Assert.Equal({2L}, Ids(OrderReportDB.GetOrderReport(0, Today.AddDays(-2).AddMinutes(1), Today.AddDays(-1).AddMinutes(1)), "OrderID"))
     End Sub
 
     <Fact>
@@ -61,6 +63,11 @@ Public Class OrderDataTests
                 Assert.Equal(1, report.crvOrderReport.Rows.Count)
                 Assert.Equal("admin", report.crvOrderReport.Rows(0).Cells("UserName").Value)
             End Using
+            ' The pickers take afternoon times.
+            form.dtpFromDate.Value = New Date(2026, 12, 1, 15, 30, 0)
+            form.dtpToDate.Value = New Date(2026, 12, 2, 21, 0, 0)
+            Assert.Equal("12/01/26 15:30:00", form.dtpFromDate.Text)
+            Assert.Equal("12/02/26 21:00:00", form.dtpToDate.Text)
         End Using
     End Sub
 

@@ -27,6 +27,11 @@ Public Class OrderTests
             frm.Show()
             Application.DoEvents()
             Assert.Equal(2, frm.lvwProductType.Items.Count)
+            ' With no product selected, Place Order does nothing.
+            frm.lvwProductType.Items(0).Selected = False
+            frm.btnPlaceOrder.PerformClick()
+            Assert.True(frm.btnPlaceOrder.Enabled)
+            frm.lvwProductType.Items(0).Selected = True
             Using driver As New FormDriver(PlaceOrder("1", "branch1"))
                 frm.btnPlaceOrder.PerformClick()
             End Using

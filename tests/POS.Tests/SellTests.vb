@@ -29,6 +29,22 @@ Public Class SellTests
         Assert.Equal("Sold", OrderDB.GetOrderDetails(501).Status)
         Assert.Equal("0.00", frm.txtSellingPriceTotal.Text)
         Assert.Equal(0, CType(frm.dgSelling.DataSource, DataSet).Tables(0).Rows.Count)
+        ' The pickers take afternoon times.
+        frm.dtpToDate.Value = New Date(2026, 12, 2, 21, 0, 0)
+        Assert.Equal("12/02/2026 21:00:00", frm.dtpToDate.Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SortedGridSellsTheOrderSelected()
+        OrderDB.InsertOrder(New OrderInfo With {.PKOrderID = 502, .FKProductID = 7, .Status = "Available", .OrderDateTime = Now,
+            .TopUpNumber = Helper.EncryptData("999"), .TopUpPassword = Helper.EncryptData("1"), .BalanceLeft = 80D, .SellPrice = 12.5D, .FKuserID = 1})
+        Dim frm As New SellForm
+        frm.Show()
+        FormDriver.SortGrid(frm.dgSelling, "PKOrderID DESC")
+        SellFirstRow(frm, Sub(d) d.btnSell.PerformClick())
+        Assert.Equal("Sold", OrderDB.GetOrderDetails(502).Status)
+        Assert.Equal("Available", OrderDB.GetOrderDetails(501).Status)
         frm.Close()
     End Sub
 

@@ -7,8 +7,12 @@ Public Class SellingPriceTests
 
     <Fact>
     Public Sub UpdateSellingPriceSavesThePrice()
+        ProductDB.InsertProduct(New ProductInfo With {.PKProductID = 8, .ProductType = "Prepaid 20", .ProductDescription = "Twenty", .RecommendedPrice = 20D})
         Dim frm As New SellingPriceForm
         frm.Show()
+        ' Sorted by type, the grid lists product 8 first.
+        FormDriver.SortGrid(frm.dgSellingPrice, "ProductType DESC")
+        frm.dgSellingPrice.CurrentRowIndex = 0
         Using driver As New FormDriver(Sub(dlg)
                                            Dim d = CType(dlg, SellingPriceDialog)
                                            d.txtSellingPrice.Text = "12.50"
@@ -17,7 +21,8 @@ Public Class SellingPriceTests
             frm.btnUpdateSellingPrice.PerformClick()
         End Using
         frm.Close()
-        Assert.Equal(12.5D, ProductDB.GetProductDetails(7).SellingPrice)
+        Assert.Equal(12.5D, ProductDB.GetProductDetails(8).SellingPrice)
+        Assert.Equal(0D, ProductDB.GetProductDetails(7).SellingPrice)
     End Sub
 
     <Fact>

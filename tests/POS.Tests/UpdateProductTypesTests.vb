@@ -42,6 +42,21 @@ Public Class UpdateProductTypesTests
     End Sub
 
     <Fact>
+    Public Sub UpdateThatCannotBeSavedShowsNoneOfIt()
+        ProductDB.InsertProduct(New ProductInfo With {.PKProductID = 1, .ProductType = "e-Point 10", .ProductDescription = "Ten", .RecommendedPrice = 10})
+        Using service As New CentralService(), dialog As New UpdateProductTypeDialog, driver As New FormDriver()
+            dialog.Show()
+            Application.DoEvents()
+            ' Another till sets a price after the dialog has read the products.
+            ProductDB.ModifyProduct(New ProductInfo With {.PKProductID = 1, .ProductType = "e-Point 10", .ProductDescription = "Ten", .SellingPrice = 12D})
+            dialog.btnUpdate.PerformClick()
+            Assert.Single(driver.Messages)
+            Assert.Equal(1, dialog.dgProducts.BindingContext(dialog.dgProducts.DataSource, dialog.dgProducts.DataMember).Count)
+        End Using
+        Assert.Single(ProductDB.GetAllProducts().Tables(0).Rows)
+    End Sub
+
+    <Fact>
     Public Sub UpdateWithTheServiceDownSaysSo()
         Using driver As New FormDriver()
             ClickUpdate()
