@@ -30,6 +30,15 @@ Public Module Helper
         End Using
     End Function
 
+    ''' <summary>
+    ''' The index in its table of the row that the grid's current row shows. A sorted grid lists
+    ''' the rows in another order than the table.
+    ''' </summary>
+    Public Function CurrentTableRow(ByVal grid As DataGrid) As Integer
+        Dim current As DataRowView = grid.BindingContext(grid.DataSource, grid.DataMember).Current
+        Return current.Row.Table.Rows.IndexOf(current.Row)
+    End Function
+
     Public Function DecryptData(ByVal encryptedText As String) As String
         Using cipher As New TripleDESCryptoServiceProvider
             Dim data As Byte() = Convert.FromBase64String(encryptedText)

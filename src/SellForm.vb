@@ -19,9 +19,7 @@ Public Class SellForm
     Private Sub btnSellSelectedTopUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSellSelectedTopUp.Click, dgSelling.DoubleClick
         ' -1 means no row is selected.
         If dgSelling.CurrentRowIndex = -1 Then Exit Sub
-        ' A sorted grid lists the rows in another order than the table, so the current row is
-        ' looked up in the table.
-        Dim index As Integer = dsProduct.Tables(0).Rows.IndexOf(CType(dgSelling.BindingContext(dsProduct, "Table").Current, DataRowView).Row)
+        Dim index As Integer = Helper.CurrentTableRow(dgSelling)
         If GetOrderDetails(index).Status = "Sold" Then
             MsgBox("This is already sold")
             Exit Sub

@@ -21,9 +21,7 @@ Public Class SellingPriceForm
             Return
         End If
 
-        ' A sorted grid lists the rows in another order than the table, so the current row is
-        ' looked up in the table.
-        Dim SellingPriceDialog As New SellingPriceDialog(GetProduct(dsSellingPrice.Tables(0).Rows.IndexOf(CType(dgSellingPrice.BindingContext(dsSellingPrice, "Table").Current, DataRowView).Row)))
+        Dim SellingPriceDialog As New SellingPriceDialog(GetProduct(Helper.CurrentTableRow(dgSellingPrice)))
         SellingPriceDialog.ShowDialog()
         SellingPriceDialog.Dispose()
         ' Reloading after the dialog closes, whether or not a price was saved, shows the new

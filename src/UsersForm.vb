@@ -34,14 +34,13 @@ Public Class UsersForm
         Dim frm As UsersDialog
         ' -1 means no current row, as in an empty list.
         If dgUsers.CurrentRowIndex <> -1 Then
-            frm = New UsersDialog(GetUserDetails(dsUsers.Tables(0).Rows.IndexOf(CType(dgUsers.BindingContext(dsUsers, "Table").Current, DataRowView).Row)))
+            frm = New UsersDialog(GetUserDetails(Helper.CurrentTableRow(dgUsers)))
             frm.ShowDialog()
             BindGrid()
         End If
     End Sub
     ''' <summary>
-    ''' Index is a row of the first table; the callers look the grid's current row up in it, as a
-    ''' sorted grid lists the rows in another order. CStr throws on a DBNull field.
+    ''' Index is a row of the first table (Helper.CurrentTableRow). CStr throws on a DBNull field.
     ''' </summary>
     Private Function GetUserDetails(ByVal Index As Integer) As UserInfo
         Dim Info As New UserInfo
@@ -55,7 +54,7 @@ Public Class UsersForm
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         If dgUsers.CurrentRowIndex <> -1 Then
             If MsgBox("Do you really want to delete the user", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                UserDB.DeleteUser(GetUserDetails(dsUsers.Tables(0).Rows.IndexOf(CType(dgUsers.BindingContext(dsUsers, "Table").Current, DataRowView).Row)).PKUserId)
+                UserDB.DeleteUser(GetUserDetails(Helper.CurrentTableRow(dgUsers)).PKUserId)
             End If
             ' Reloads whether or not the deletion was confirmed.
             BindGrid()
