@@ -116,9 +116,7 @@ Public Class OrderDB
     ''' </summary>
     Public Shared Function GetAllOrdersWithProductDetails(ByVal status As Integer, ByVal fromDate As Date, ByVal toDate As Date) As DataSet
         Dim pFromDate As New OleDbParameter("@pFromDate", OleDbType.Date)
-        ' Both parameters carry the same name. Only their order decides which ? each fills: first
-        ' the from date, then the to date.
-        Dim pToDate As New OleDbParameter("@pFromDate", OleDbType.Date)
+        Dim pToDate As New OleDbParameter("@pToDate", OleDbType.Date)
         pFromDate.Value = fromDate
         pToDate.Value = toDate
 
@@ -142,7 +140,7 @@ Public Class OrderDB
     ''' </summary>
     Public Shared Function GetAllOrdersWithProducts(ByVal status, ByVal beginDate, ByVal endDate) As DataSet
         Dim pFromDate As New OleDbParameter("@pFromDate", OleDbType.Date)
-        Dim pToDate As New OleDbParameter("@pFromDate", OleDbType.Date)
+        Dim pToDate As New OleDbParameter("@pToDate", OleDbType.Date)
         pFromDate.Value = beginDate
         pToDate.Value = endDate
 

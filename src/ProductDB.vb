@@ -22,15 +22,15 @@ Public Class ProductDB
         Dim pProductType As New OleDbParameter("@ProductType", OleDbType.VarChar, 50)
         Dim pProductDescription As New OleDbParameter("@ProductDescription", OleDbType.VarChar, 50)
         Dim pRecommendedPrice As New OleDbParameter("@RecommendedPrice", OleDbType.Currency)
-        Dim pBalanceLeft As New OleDbParameter("@PKProductID", OleDbType.Currency)
+        Dim pSellingPrice As New OleDbParameter("@SellingPrice", OleDbType.Currency)
         pPKProductID.Value = Product.PKProductID
         pProductType.Value = Product.ProductType
         pProductDescription.Value = Product.ProductDescription
         pRecommendedPrice.Value = Product.RecommendedPrice
-        pBalanceLeft.Value = DBNull.Value
+        pSellingPrice.Value = DBNull.Value
 
 
-        AccessHelper.ExecuteNonQuery(ConnectionString, CommandType.Text, "Insert into Product (PKProductID,ProductDescription,ProductType,RecommendedPrice,SellingPrice) values (?,?,?,?,?)", pPKProductID, pProductDescription, pProductType, pRecommendedPrice, pBalanceLeft)
+        AccessHelper.ExecuteNonQuery(ConnectionString, CommandType.Text, "Insert into Product (PKProductID,ProductDescription,ProductType,RecommendedPrice,SellingPrice) values (?,?,?,?,?)", pPKProductID, pProductDescription, pProductType, pRecommendedPrice, pSellingPrice)
 
     End Function
 

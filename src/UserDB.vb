@@ -17,7 +17,7 @@ Public Class UserDB
     ''' </summary>
     Public Shared Function InsertUser(ByVal user As UserInfo) As Long
 
-        Dim pUserName As New OleDbParameter("PKOrderID", OleDbType.VarChar, 20)
+        Dim pUserName As New OleDbParameter("UserName", OleDbType.VarChar, 20)
         Dim pPassword As New OleDbParameter("password", System.Data.OleDb.OleDbType.VarChar, 255)
         Dim pRole As New OleDbParameter("Role", System.Data.OleDb.OleDbType.VarChar, 20)
         pUserName.Value = user.UserName
