@@ -8,8 +8,8 @@ Public Class FailedOrderReportDB
     ''' a reply with no tables, raises an exception to the caller. Six columns are copied by name.
     ''' </summary>
     Public Shared Function GetFailedOrderReport(ByVal BranchID As Integer) As FailedOrderDataSet
-        Dim posink As New POS.POService.PosService
-        Dim dsAllOrderReport As DataSet = posink.GetAllFailedOrders(BranchID)
+        Dim objPosService As New POS.POService.PosService
+        Dim dsAllOrderReport As DataSet = objPosService.GetAllFailedOrders(BranchID)
         Dim failedOrderDS As New FailedOrderDataSet
         Dim row As DataRow
 

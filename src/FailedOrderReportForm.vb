@@ -13,7 +13,7 @@ Partial Public Class FailedOrderReportForm
         InitializeComponent()
     End Sub
 
-    Private Sub FailedOrderReportDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FailedOrderReportForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BindGrid()
     End Sub
 

@@ -15,7 +15,7 @@ Partial Public Class MainForm
     Private WithEvents frmChangePassword As ChangePassword
     Private WithEvents frmSell As SellForm
     Private WithEvents dlgUpdateProductType As UpdateProductTypeDialog
-    Private WithEvents dlgSellingPrice As SellingPriceForm
+    Private WithEvents frmSellingPrice As SellingPriceForm
     Private WithEvents frmUsers As UsersForm
     Private WithEvents frmOrderReport As OrderReportForm
     Private WithEvents frmFailedOrders As FailedOrderReportForm
@@ -37,8 +37,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub btnSetSellingPrices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetSellingPrices.Click
-        dlgSellingPrice = New SellingPriceForm
-        dlgSellingPrice.ShowDialog()
+        frmSellingPrice = New SellingPriceForm
+        frmSellingPrice.ShowDialog()
     End Sub
 
     Private Sub btnOrderReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrderReport.Click

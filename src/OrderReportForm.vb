@@ -7,7 +7,7 @@ Public Class OrderReportForm
     ''' </summary>
     Private status As Integer = 0
 
-    Private Sub SellForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OrderReportForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Each assignment raises ValueChanged, which binds the grid before the explicit call
         ' below.
         dtpFromDate.Value = Now().AddMonths(-1)

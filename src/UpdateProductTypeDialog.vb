@@ -91,7 +91,7 @@ Public Class UpdateProductTypeDialog
 
     End Sub
 
-    Private Function IsExists(ByVal productid As Integer) As ProductInfo
+    Private Function FindLocalProduct(ByVal productid As Integer) As ProductInfo
         Dim i As Integer
         For i = 0 To dsLocalProduct.Tables(0).Rows.Count() - 1
             If productid = dsLocalProduct.Tables(0).Rows(i).Item(0) Then
