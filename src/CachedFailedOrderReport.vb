@@ -47,8 +47,7 @@ Public Class CachedFailedOrderReport
 
     Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
         ' No custom cache key is supplied.
-        Dim key As String = Nothing
-        Return key
+        Return Nothing
 
     End Function
 

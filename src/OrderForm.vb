@@ -68,8 +68,6 @@ Public Class OrderForm
     End Sub
 
     Private Sub OrderForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim dt As DataSet = ProductDB.GetAllProducts()
-
         InitListView()
 
         ' With no products, Place Order is disabled because its handler needs a selected item.
@@ -89,7 +87,6 @@ Public Class OrderForm
 
         lvwProductType.FullRowSelect = True
 
-        Dim ds As DataSet = ProductDB.GetAllProducts()
         Dim dt As DataTable = ProductDB.GetAllProducts.Tables(0)
         Dim lsvItem As ListViewItem
         For iIndex = 0 To dt.Rows.Count - 1

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Public Class UsersForm
 
     Public Sub New()
