@@ -24,6 +24,9 @@ Partial Public Class FailedOrderReportForm
         ds = FailedOrderReportDB.GetFailedOrderReport(CInt(Helper.BranchID))
 
         dgFailedOrders.SetDataBinding(ds, "FailedOrders")
+        ' The grid is read-only, so its list takes no new rows: under Mono a grid whose list allows
+        ' them edits a row that isn't there when it takes the focus with an empty list.
+        CType(CType(BindingContext(ds, "FailedOrders"), CurrencyManager).List, DataView).AllowNew = False
     End Sub
 
     Private Sub btnReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReport.Click

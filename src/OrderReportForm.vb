@@ -24,6 +24,9 @@ Public Class OrderReportForm
         dsProduct = OrderDB.GetAllOrdersWithProductDetails(status, dtpFromDate.Value, dtpToDate.Value)
         dgSelling.Enabled = False
         dgSelling.SetDataBinding(dsProduct, "Table")
+        ' The grid is read-only, so its list takes no new rows: under Mono a grid whose list allows
+        ' them edits a row that isn't there when it takes the focus with an empty list.
+        CType(CType(BindingContext(dsProduct, "Table"), CurrencyManager).List, DataView).AllowNew = False
         'Total selling price
         dgSelling.Enabled = True
         If Not (dgSelling.DataSource Is Nothing) AndAlso Not (dgSelling.BindingContext Is Nothing) Then

@@ -16,8 +16,8 @@ Public Class SellForm
     End Sub
 
     Private Sub btnSellSelectedTopUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSellSelectedTopUp.Click, dgSelling.DoubleClick
-        ' -1 means no row is selected.
-        If dgSelling.CurrentRowIndex = -1 Then Exit Sub
+        ' -1 means no row is selected (on an empty list Mono's CurrentRowIndex stays 0).
+        If BindingContext(dsProduct, "Table").Position = -1 Then Exit Sub
         Dim index As Integer = Helper.CurrentTableRow(dgSelling)
         If GetOrderDetails(index).Status = "Sold" Then
             MsgBox("This is already sold")
@@ -59,6 +59,9 @@ Public Class SellForm
         dsProduct = OrderDB.GetAllOrdersWithProductDetails(status, dtpFromDate.Value, dtpToDate.Value)
         dgSelling.Enabled = False
         dgSelling.SetDataBinding(dsProduct, "Table")
+        ' The grid is read-only, so its list takes no new rows: under Mono a grid whose list allows
+        ' them edits a row that isn't there when it takes the focus with an empty list.
+        CType(CType(BindingContext(dsProduct, "Table"), CurrencyManager).List, DataView).AllowNew = False
         dgSelling.Enabled = True
         Dim totalSellingPrice As Decimal
         Dim rowCount As Integer = 0

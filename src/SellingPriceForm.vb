@@ -15,9 +15,9 @@ Public Class SellingPriceForm
 #Region "Event Handlers"
 
     Private Sub btnUpdateSellingPrice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdateSellingPrice.Click, dgSellingPrice.DoubleClick
-        ' CurrentRowIndex is -1 when the grid has no current row, for example on an empty list,
-        ' and double-click goes through this handler too.
-        If dgSellingPrice.CurrentRowIndex = -1 Then
+        ' Position is -1 when the grid has no current row, for example on an empty list (where
+        ' Mono's CurrentRowIndex stays 0), and double-click goes through this handler too.
+        If BindingContext(dsSellingPrice, "Table").Position = -1 Then
             Return
         End If
 
@@ -45,6 +45,9 @@ Public Class SellingPriceForm
         ' The grid and its table style map to a table named "Table", so the column headers and
         ' price formats only apply under that name.
         dgSellingPrice.SetDataBinding(dsSellingPrice, "Table")
+        ' The grid is read-only, so its list takes no new rows: under Mono a grid whose list allows
+        ' them edits a row that isn't there when it takes the focus with an empty list.
+        CType(CType(BindingContext(dsSellingPrice, "Table"), CurrencyManager).List, DataView).AllowNew = False
     End Sub
 
     ''' <summary>

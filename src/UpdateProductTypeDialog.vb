@@ -25,6 +25,9 @@ Public Class UpdateProductTypeDialog
         daProduct.MissingSchemaAction = MissingSchemaAction.AddWithKey
         daProduct.Fill(dsLocalProduct, "Product")
         dsLocalProduct.Tables(0).DefaultView.RowFilter = "Active=True"
+        ' The grid is read-only, so its list takes no new rows: under Mono a grid whose list allows
+        ' them edits a row that isn't there when it takes the focus with an empty list.
+        dsLocalProduct.Tables(0).DefaultView.AllowNew = False
         dgProducts.SetDataBinding(dsLocalProduct.Tables(0).DefaultView(), "")
 
     End Sub

@@ -22,6 +22,9 @@ Public Class UsersForm
     Private Sub BindGrid()
         dsUsers = UserDB.GetAllUsers
         dgUsers.SetDataBinding(dsUsers, "Table")
+        ' The grid is read-only, so its list takes no new rows: under Mono a grid whose list allows
+        ' them edits a row that isn't there when it takes the focus with an empty list.
+        CType(CType(BindingContext(dsUsers, "Table"), CurrencyManager).List, DataView).AllowNew = False
     End Sub
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Dim frm As New UsersDialog(Nothing)
@@ -31,8 +34,8 @@ Public Class UsersForm
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         Dim frm As UsersDialog
-        ' -1 means no current row, as in an empty list.
-        If dgUsers.CurrentRowIndex <> -1 Then
+        ' -1 means no current row, as in an empty list (where Mono's CurrentRowIndex stays 0).
+        If BindingContext(dsUsers, "Table").Position <> -1 Then
             frm = New UsersDialog(GetUserDetails(Helper.CurrentTableRow(dgUsers)))
             frm.ShowDialog()
             BindGrid()
@@ -51,7 +54,7 @@ Public Class UsersForm
         Return Info
     End Function
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        If dgUsers.CurrentRowIndex <> -1 Then
+        If BindingContext(dsUsers, "Table").Position <> -1 Then
             If MsgBox("Do you really want to delete the user", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 UserDB.DeleteUser(GetUserDetails(Helper.CurrentTableRow(dgUsers)).PKUserId)
             End If

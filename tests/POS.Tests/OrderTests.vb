@@ -100,4 +100,16 @@ Public Class OrderTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub FailedOrderReportOpensWithNoFailedOrders()
+        Using service As New CentralService(), frm As New FailedOrderReportForm
+            Helper.BranchID = 1
+            ' The grid takes the focus as the form opens.
+            frm.Show()
+            Application.DoEvents()
+            Assert.Empty(CType(frm.dgFailedOrders.DataSource, DataSet).Tables("FailedOrders").Rows)
+            Assert.True(frm.Visible)
+        End Using
+    End Sub
+
 End Class

@@ -26,6 +26,18 @@ Public Class SellingPriceTests
     End Sub
 
     <Fact>
+    Public Sub OpensWithNoProducts()
+        TestDatabase.Reset()
+        Using frm As New SellingPriceForm
+            ' The grid takes the focus as the form opens.
+            frm.Show()
+            Application.DoEvents()
+            frm.btnUpdateSellingPrice.PerformClick()
+            Assert.True(frm.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PriceThatIsNotANumberIsRefused()
         For Each price As String In {"abc", ""}
             Dim d As New SellingPriceDialog(ProductDB.GetProductDetails(7))
